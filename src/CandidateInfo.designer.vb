@@ -39,6 +39,7 @@ Partial Class CandidateInfo
         Me.lbl_CandNum = New System.Windows.Forms.Label()
         Me.lbl_Exam = New System.Windows.Forms.Label()
         Me.lbl_CentreNum = New System.Windows.Forms.Label()
+        Me.HTMLprintControl = New System.Windows.Forms.WebBrowser()
         Me.SuspendLayout()
         '
         'tb_Name
@@ -209,10 +210,19 @@ Partial Class CandidateInfo
         Me.lbl_CentreNum.Text = "Error - Cannot be empty"
         Me.lbl_CentreNum.Visible = False
         '
+        'HTMLprintControl
+        '
+        Me.HTMLprintControl.Location = New System.Drawing.Point(0, 0)
+        Me.HTMLprintControl.Name = "HTMLprintControl"
+        Me.HTMLprintControl.Size = New System.Drawing.Size(20, 20)
+        Me.HTMLprintControl.TabIndex = 16
+        Me.HTMLprintControl.Visible = False
+        '
         'CandidateInfo
         '
         Me.ClientSize = New System.Drawing.Size(384, 366)
         Me.ControlBox = False
+        Me.Controls.Add(Me.HTMLprintControl)
         Me.Controls.Add(Me.lbl_CentreNum)
         Me.Controls.Add(Me.lbl_Exam)
         Me.Controls.Add(Me.lbl_CandNum)
@@ -259,4 +269,5 @@ Partial Class CandidateInfo
     Friend WithEvents lbl_CandNum As System.Windows.Forms.Label
     Friend WithEvents lbl_Exam As System.Windows.Forms.Label
     Friend WithEvents lbl_CentreNum As System.Windows.Forms.Label
+    Friend WithEvents HTMLprintControl As System.Windows.Forms.WebBrowser
 End Class

@@ -1,6 +1,5 @@
 Imports System.IO
 
-Namespace RichTextEditor
 Public Class CandidateInfo
     Private mMain As Form2
     'Keeps a reference to Form2 in mMain so that variables can be passed between these two forms.
@@ -24,17 +23,17 @@ Public Class CandidateInfo
 
         ' A stored value of one character is not preloaded, which matches the rule in
         ' VerifyInfoBoxes.
-        If PublicVars.CandidateInfo_Name > "" And PublicVars.CandidateInfo_Name.Length > 1 Then
+        If Form2.CandidateInfo_Name > "" And Form2.CandidateInfo_Name.Length > 1 Then
             'Checks there is a name stored, if so this will be preloaded into the textbox
-            tb_Name.Text = PublicVars.CandidateInfo_Name
+            tb_Name.Text = Form2.CandidateInfo_Name
         End If
-        If PublicVars.CandidateInfo_CandNum > "" And PublicVars.CandidateInfo_CandNum.Length > 1 Then
+        If Form2.CandidateInfo_CandNum > "" And Form2.CandidateInfo_CandNum.Length > 1 Then
             'Checks if there is a candidate number stored, if so this will be preloaded into the textbox
-            tb_CandNum.Text = PublicVars.CandidateInfo_CandNum
+            tb_CandNum.Text = Form2.CandidateInfo_CandNum
         End If
-        If PublicVars.CandidateInfo_Exam > "" And PublicVars.CandidateInfo_Exam.Length > 1 Then
+        If Form2.CandidateInfo_Exam > "" And Form2.CandidateInfo_Exam.Length > 1 Then
             'Checks if there is an exambord/unit/subject etc. stored, if so, it will be preloaded into the textbox
-            tb_Exam.Text = PublicVars.CandidateInfo_Exam
+            tb_Exam.Text = Form2.CandidateInfo_Exam
         End If
 
     End Sub
@@ -45,16 +44,15 @@ Public Class CandidateInfo
     ''' </summary>
     Private Sub CandidateInfo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Form2.MenuStrip1.Enabled = True
-        Form2.rtbDoc.Enabled = True
-        Form2.ToolStrip1.Enabled = True
+        Form2.TextBox1.Enabled = True
 
-        PublicVars.CandidateInfo_Name = tb_Name.Text
-        PublicVars.CandidateInfo_CandNum = tb_CandNum.Text
-        PublicVars.CandidateInfo_Exam = tb_Exam.Text
+        Form2.CandidateInfo_Name = tb_Name.Text
+        Form2.CandidateInfo_CandNum = tb_CandNum.Text
+        Form2.CandidateInfo_Exam = tb_Exam.Text
         'Sets the PublicVariable to the textbox inputs, this can then be picked up by other forms/windows to prefill the candidateinfo screen
         'This happens when the form is closing, ready for next call
-        If PublicVars.SavePromptAfterCandidateInfoScreenOnLaunch = 1 Then '1 = yes, 0 = no
-            If PublicVars.currentFile = String.Empty Then
+        If Form2.SavePromptAfterCandidateInfoScreenOnLaunch = 1 Then '1 = yes, 0 = no
+            If File.Exists(Form2.CurrentFilePath) = False Then
                 ' This form is TopMost, so it is lowered first to keep it from covering the save
                 ' dialog.
                 Me.TopMost = False
@@ -75,7 +73,7 @@ Public Class CandidateInfo
             saveFileDialog1.DefaultExt = "ExamText"
             saveFileDialog1.Filter = "Exam Text Files|*.ExamText"
             saveFileDialog1.FilterIndex = 1
-            saveFileDialog1.InitialDirectory = PublicVars.DefaultSavePath
+            saveFileDialog1.InitialDirectory = Form2.DefaultSavePath
             Dim result As DialogResult = saveFileDialog1.ShowDialog() ' Show the dialog
             If (result = DialogResult.OK) Then ' Test if result is OK
                 If saveFileDialog1.FileName = "" Then
@@ -86,11 +84,12 @@ Public Class CandidateInfo
                 If Path.GetExtension(saveFileDialog1.FileName).ToUpper = ".EXAMTEXT" Then
 
 
-                    PublicVars.currentFile = saveFileDialog1.FileName
+                    Form2.CurrentFilePath = saveFileDialog1.FileName
                     Form2.Save2XML()
+                    Form2.FirstRun = 0
                 End If
-                Form2.rtbDoc.Modified = False
-                MessageBox.Show(PublicVars.currentFile.ToString & " saved.", "File Save")
+                Form2.TextBox1.Modified = False
+                MessageBox.Show(Form2.CurrentFilePath.ToString & " saved.", "File Save")
             Else
                 MessageBox.Show("Save File request cancelled by user.", "Cancelled")
             End If
@@ -135,7 +134,7 @@ Public Class CandidateInfo
         If VerifyInfoBoxes() Then 'if this function returns true, everything is fine and it proceeds, otherwise it errors and returns the reason. 
             'These results flag errors on the screen
             'If everything is ok, the textbox values are placed in public variables and the screen closes
-            PublicVars.HeaderToPrint = "Name: " & tb_Name.Text & " | Centre: " & tb_CentreNum.Text & " | Candidate: " & tb_CandNum.Text & " | Exam: " & tb_Exam.Text
+            Form2.HeaderToPrint = "Name: " & tb_Name.Text & " | Centre: " & tb_CentreNum.Text & " | Candidate: " & tb_CandNum.Text & " | Exam: " & tb_Exam.Text
             ' Printing happens before Close, so the FormClosing re-enable and save steps run after
             ' the print.
             Form2.Print()
@@ -182,9 +181,9 @@ Public Class CandidateInfo
         If VerifyInfoBoxes() Then 'if this function returns true, everything is fine and it proceeds, otherwise it errors and returns the reason.
             'These results flag errors on the screen
             'If everything is ok, the textbox values are placed in public variables and the screen closes
-            PublicVars.CandidateInfo_Name = tb_Name.Text
-            PublicVars.CandidateInfo_CandNum = tb_CandNum.Text
-            PublicVars.CandidateInfo_Exam = tb_Exam.Text
+            Form2.CandidateInfo_Name = tb_Name.Text
+            Form2.CandidateInfo_CandNum = tb_CandNum.Text
+            Form2.CandidateInfo_Exam = tb_Exam.Text
             btn_ok.Visible = False
             btn_print.Visible = True
             Me.Close()
@@ -216,4 +215,3 @@ Public Class CandidateInfo
         End If
     End Sub
 End Class
-End Namespace
