@@ -164,6 +164,9 @@ Public Class Form2
         End If
 
         'Delete old backup files (greater than 24 hours)
+        If TempFilePath = "" Then
+            TempFilePath = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData
+        End If
         DeleteOldVersions()
 
         'Load other general settings
@@ -194,10 +197,6 @@ Public Class Form2
             OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.Desktop
         Else
             OpenFileDialog1.InitialDirectory = DefaultOpenPath
-        End If
-
-        If TempFilePath = "" Then
-            TempFilePath = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData
         End If
 
     End Sub
@@ -646,6 +645,7 @@ Public Class Form2
     Private Sub PrintDocument1_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ' The count is reset for each print job so page numbers restart at 1.
         PageNum = 0
+        stringToPrint = TextBox1.Text
     End Sub
     '=== Disable Windows Keys ====
     '==============================
