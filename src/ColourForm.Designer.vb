@@ -49,7 +49,7 @@ Partial Class ColourForm
         '
         'ColourForm
         '
-        Me.ClientSize = New System.Drawing.Size(244, 104)
+        Me.ClientSize = New System.Drawing.Size(244, 120)
         Me.ControlBox = False
         Me.Controls.Add(Me.btn_close)
         Me.Controls.Add(Me.btn_background)

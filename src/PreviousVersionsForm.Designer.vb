@@ -67,7 +67,7 @@ Partial Class PreviousVersionsForm
         '
         'PreviousVersionsForm
         '
-        Me.ClientSize = New System.Drawing.Size(345, 124)
+        Me.ClientSize = New System.Drawing.Size(345, 140)
         Me.ControlBox = False
         Me.Controls.Add(Me.btn_close)
         Me.Controls.Add(Me.btn_restore)

@@ -25,8 +25,6 @@ Public Class App
             config(p.Name) = Convert.ChangeType(p.DefaultValue, p.PropertyType)
         Next
         config.DefaultBackupPath = Folder
-        config.DefaultSavePath = Folder
-        config.DefaultOpenPath = Folder
         For i = 0 To settings.Length - 1 Step 2
             config(settings(i)) = Convert.ChangeType(settings(i + 1), config.Properties(settings(i)).PropertyType)
         Next
