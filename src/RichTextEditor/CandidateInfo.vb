@@ -17,7 +17,7 @@ Public Class CandidateInfo
         Me.BringToFront()
 
 
-        ' The centre number comes from program settings, not PublicVars, and FormClosing does not
+        ' The centre number comes from program settings, not Form2, and FormClosing does not
         ' store it back.
         tb_CentreNum.Text = My.Settings.ExamCentreNumber 'loads the program settings into this textbox
 
