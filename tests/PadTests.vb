@@ -67,16 +67,17 @@ Public Class PadTests
     End Sub
 
     <Fact>
-    Public Sub CharacterMapStartsBesideThePad()
+    Public Sub CharacterMapStartsBesideThePadAndClosesWithIt()
+        Dim charMaps As Process()
         Using app As New App("ShowCandidateInfoScreenOnLaunch", "0")
             app.Run(Sub()
                         app.Form2.CharacterMapToolStripMenuItem.PerformClick()
                         Assert.False(app.Form2.TopMost)
                     End Sub)
+            ' Found by the name that Form2 ends on closing.
+            Assert.True(Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName("charmap").Any(), 10000))
+            charMaps = Process.GetProcessesByName("charmap")
         End Using
-        Threading.Thread.Sleep(1000)
-        Dim charMaps = Process.GetProcesses().Where(Function(p) p.ProcessName.EndsWith("gucharmap")).ToList()
-        Assert.NotEmpty(charMaps)
-        charMaps.ForEach(Sub(p) p.Kill())
+        Assert.All(charMaps, Sub(p) Assert.True(Threading.SpinWait.SpinUntil(Function() p.HasExited, 10000)))
     End Sub
 End Class
