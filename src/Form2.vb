@@ -123,10 +123,10 @@ Public Class Form2
         End Try
     End Sub
 
-    'Displays the current time in a specific format
+    'Displays the current time in a specific format, on the form's own thread
     Private Sub Tick(ByVal state As Object)
         Dim Nowtime As String = "ddd, d/MM/yyyy   HH:mm:ss"
-        ClockTime.Text = (Now.ToString(Nowtime))
+        BeginInvoke(New MethodInvoker(Sub() ClockTime.Text = (Now.ToString(Nowtime))))
     End Sub
     Private TimerCtrl As System.Threading.Timer
 
@@ -203,13 +203,16 @@ Public Class Form2
 
     'This is the main save sub for saving content
     Private Sub Save()
-        ' Errors from Save2XML are swallowed. FirstRun is only cleared when the write succeeds.
+        ' An error from Save2XML is shown and ends the save, so the file is not reported as saved
+        ' and the text stays modified. FirstRun is only cleared when the write succeeds.
         Try
             Save2XML()
             If FirstRun = 1 Then
                 FirstRun = 0
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString, "Error")
+            Exit Sub
         End Try
         If ShowMsgWindow = True Then
             MsgWindowText = "Your file has been Saved!"
@@ -257,7 +260,7 @@ Public Class Form2
         doc.Load(CurrentFilePath)
 
         ' The absolute path only matches a root named Candidate, so the loop runs at most once. A
-        ' missing child element throws, which Open swallows, and fields assigned before it keep
+        ' missing child element throws, which Open shows, and fields assigned before it keep
         ' their new values.
         For Each node As XmlNode In doc.DocumentElement.SelectNodes("/Candidate")
             CandidateInfo_Name = node.SelectSingleNode("Candidate_Name").InnerText
@@ -302,11 +305,14 @@ Public Class Form2
             FirstRun = 0
         End If
         ' The box is cleared first, so a failed load leaves it empty rather than showing the
-        ' previous answer.
+        ' previous answer. The file is then not kept as the current one, so that no save or
+        ' autosave writes over it (the timer goes on while the error is shown).
         TextBox1.Text = ""
         Try
             OpenXML()
         Catch ex As Exception
+            CurrentFilePath = Nothing
+            MessageBox.Show(ex.Message.ToString, "Error")
         End Try
     End Sub
 
@@ -383,6 +389,7 @@ Public Class Form2
                     Try
                         Save2XML()
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message.ToString, "Error")
                     End Try
                 End If
             End If
@@ -424,6 +431,7 @@ Public Class Form2
         If DisableKeys = 1 Then
             UnhookWindowsHookEx(_hookID)
         End If
+        TimerCtrl.Dispose()
         ' A backup is written on every close, even when nothing changed since the last one.
         AutoSaveBackup()
         My.Settings.HasAppClosedGracefully = 1
@@ -494,9 +502,10 @@ Public Class Form2
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         If DoubleLineSpacePrint = 1 Then
             Dim NewLine As String
-            ' Only CRLF pairs become <br>; a lone LF is left as it is. When double spacing is off,
-            ' the HTML control keeps whatever it held before.
-            NewLine = Replace(TextBox1.Text, Chr(13) & Chr(10), "<br>")
+            ' The answer's markup characters are escaped, then only CRLF pairs become <br>; a lone LF
+            ' is left as it is. When double spacing is off, the HTML control keeps whatever it held
+            ' before.
+            NewLine = Replace(System.Net.WebUtility.HtmlEncode(TextBox1.Text), Chr(13) & Chr(10), "<br>")
             CandidateInfo.HTMLprintControl.DocumentText = PrintTextSetupCSS(NewLine)
         End If
 
@@ -525,10 +534,12 @@ Public Class Form2
         ' The header sits at a fixed point (95, 50) in page units, and the page number sits 100
         ' from the right edge and 87 from the bottom. Both use PrintFontSize minus 4, so 12
         ' becomes 8, and a size of 4 or less makes the Font constructor throw.
-        e.Graphics.DrawString(HeaderToPrint, New Font(My.Settings.ExamFontFamily, (My.Settings.PrintFontSize - 4)), Brushes.Black, _
-        95, 79 - 29)
-        e.Graphics.DrawString("Page: " & PageNum, New Font(My.Settings.ExamFontFamily, (My.Settings.PrintFontSize - 4)), Brushes.Black, _
-            e.PageBounds.Width - 100, e.PageBounds.Height - 87)
+        Using HeaderFont As New Font(My.Settings.ExamFontFamily, (My.Settings.PrintFontSize - 4))
+            e.Graphics.DrawString(HeaderToPrint, HeaderFont, Brushes.Black, _
+            95, 79 - 29)
+            e.Graphics.DrawString("Page: " & PageNum, HeaderFont, Brushes.Black, _
+                e.PageBounds.Width - 100, e.PageBounds.Height - 87)
+        End Using
         e.Graphics.DrawString(stringToPrint, PrintFont, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
 
         ' The fitted characters are dropped, and whatever is left goes on the next page.
@@ -537,15 +548,15 @@ Public Class Form2
     End Sub
     Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click
         Dim DialogueResult As Integer
-        ' The path is cleared before asking, so even answering No leaves no current file, and
-        ' later saves go through the dialog.
-        CurrentFilePath = Nothing
+        ' Only Yes clears the path, which leaves no current file, so later saves go through the
+        ' dialog.
         SaveFileDialog1.FileName = "NewFile"
         DialogueResult = MessageBox.Show("Are you sure you want to start again?", "Confirm New", MessageBoxButtons.YesNo)
         If DialogueResult = System.Windows.Forms.DialogResult.No Then
             Return
         End If
         If DialogueResult = System.Windows.Forms.DialogResult.Yes Then
+            CurrentFilePath = Nothing
             TextBox1.Clear()
         End If
     End Sub
@@ -581,8 +592,8 @@ Public Class Form2
     Private Sub CharacterMapToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CharacterMapToolStripMenuItem.Click
         Dim iPtr As IntPtr
         Dim proc As Process = Diagnostics.Process.Start("charmap.exe")
-        ' The handle is read straight after Start and may still be zero if no window exists yet.
-        ' In that case the calls below do nothing visible.
+        ' The handle is read once the new process waits for input, so that its window exists.
+        proc.WaitForInputIdle()
         iPtr = proc.MainWindowHandle
 
         If IsIconic(iPtr) Then
@@ -661,7 +672,7 @@ Public Class Form2
     Private Shared Function IsIconic(ByVal handle As IntPtr) As Boolean
     End Function
     ' Keyboard Event
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr)
 
     Public Declare Auto Function SetWindowsHookEx Lib "user32.dll" _
       (ByVal idHook As Integer, _
@@ -701,9 +712,11 @@ Public Class Form2
         If nCode >= 0 And wParam = WM_KEYUP Then
             Dim data As Keys = Marshal.ReadInt32(lParam)
             If (data = Keys.LWin Or data = Keys.RWin) Then
-                ' When a Windows key is released, a key-down for another virtual key is injected
-                ' first. The original message is still passed on below and is not swallowed.
+                ' When a Windows key is released, a press and release of another virtual key are
+                ' injected first. The original message is still passed on below and is not
+                ' swallowed.
                 keybd_event(&HFB, &H0, KEYEVENTF_EXTENDEDKEY, 0)
+                keybd_event(&HFB, &H0, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
             End If
         End If
         ' The hook always forwards to the next hook and never returns a blocking value.

@@ -19,7 +19,7 @@ void *CallNextHookEx(void *hhk, int nCode, void *wParam, void *lParam)
     return 0;
 }
 
-void keybd_event(unsigned char bVk, unsigned char bScan, long dwFlags, long dwExtraInfo)
+void keybd_event(unsigned char bVk, unsigned char bScan, unsigned int dwFlags, void *dwExtraInfo)
 {
 }
 

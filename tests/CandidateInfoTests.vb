@@ -2,17 +2,20 @@ Imports System.Drawing.Printing
 Imports System.Xml
 
 Public Class CandidateInfoTests
+    ' Fills the three boxes with details that pass, and clicks Ok.
+    Private Shared Sub OkWithDetails()
+        Dim info = ExamWritePad.My.MyProject.Forms.CandidateInfo
+        info.tb_Name.Text = "Ann Smith"
+        info.tb_CandNum.Text = "0042"
+        info.tb_Exam.Text = "History Paper 2"
+        info.btn_ok.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub OkKeepsTheDetailsAndSavesWhereTheCandidateChooses()
         Using app As New App()
             Dim examFile = app.File("answer.ExamText")
-            app.Run(Sub()
-                        Dim info = ExamWritePad.My.MyProject.Forms.CandidateInfo
-                        info.tb_Name.Text = "Ann Smith"
-                        info.tb_CandNum.Text = "0042"
-                        info.tb_Exam.Text = "History Paper 2"
-                        info.btn_ok.PerformClick()
-                    End Sub, App.Choose(examFile), App.Click("OK"))
+            app.Run(AddressOf OkWithDetails, App.Choose(examFile), App.Click("OK"))
             app.Run(Sub()
                         Assert.Equal("Ann Smith", app.Form2.CandidateInfo_Name)
                         Assert.Equal("0042", app.Form2.CandidateInfo_CandNum)
@@ -27,6 +30,15 @@ Public Class CandidateInfoTests
             doc.Load(examFile)
             Assert.Equal("Ann Smith", doc.SelectSingleNode("/Candidate/Candidate_Name").InnerText)
             Assert.Equal("My answer", doc.SelectSingleNode("/Candidate/Answer").InnerText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ALaunchSaveUnderAnotherExtensionIsNotReportedAsSaved()
+        Using app As New App()
+            Dim otherFile = app.File("answer.txt")
+            app.Run(AddressOf OkWithDetails, App.Choose(otherFile))
+            Assert.False(File.Exists(otherFile))
         End Using
     End Sub
 

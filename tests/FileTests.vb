@@ -25,12 +25,23 @@ Public Class FileTests
                         app.Form2.SaveToolStripMenuItem.PerformClick()
                     End Sub)
             Assert.Equal("Second draft", Answer(examFile))
+            ' A file that can't be written is reported, and the answer stays unsaved.
+            Using lock As New FileStream(examFile, FileMode.Open, FileAccess.Read, FileShare.None)
+                app.Run(Sub()
+                            app.Form2.TextBox1.Text = "Third draft"
+                            app.Form2.SaveToolStripMenuItem.PerformClick()
+                            Assert.True(app.Form2.TextBox1.Modified)
+                        End Sub, Sub(dialog)
+                                     Assert.Equal("Error", dialog.Text)
+                                     App.Click("OK")(dialog)
+                                 End Sub)
+            End Using
         End Using
     End Sub
 
     <Fact>
     Public Sub OpenLoadsTheAnswerAndTheDetails()
-        Using app As New App("ShowCandidateInfoScreenOnLaunch", "0")
+        Using app As New App("ShowCandidateInfoScreenOnLaunch", "0", "RecoveryTimer", "200")
             Dim examFile = app.File("given.ExamText")
             File.WriteAllText(examFile, "<?xml version=""1.0""?><Candidate><Candidate_Name>N</Candidate_Name>" &
                               "<Candidate_Number>45</Candidate_Number><Candidate_Exam>E</Candidate_Exam>" &
@@ -46,6 +57,12 @@ Public Class FileTests
                         app.Form2.SaveToolStripMenuItem.PerformClick()
                     End Sub, App.Choose(examFile))
             Assert.Equal("a < b", Answer(examFile))
+            ' A file that is no exam file is reported, and AutoSave leaves it as it is.
+            Dim notes = app.File("notes.ExamText")
+            File.WriteAllText(notes, "plain notes")
+            app.Run(Sub() app.Form2.OpenToolStripMenuItem.PerformClick(), App.Choose(notes), App.Click("OK"))
+            Threading.Thread.Sleep(1000)
+            Assert.Equal("plain notes", File.ReadAllText(notes))
         End Using
     End Sub
 

@@ -80,16 +80,17 @@ Public Class CandidateInfo
                     Exit Sub
                 End If
 
-                ' Only a name ending in .ExamText, in any letter case, sets currentFile and saves.
+                ' Only a name ending in .ExamText, in any letter case, sets currentFile, saves and
+                ' says so.
                 If Path.GetExtension(saveFileDialog1.FileName).ToUpper = ".EXAMTEXT" Then
 
 
                     Form2.CurrentFilePath = saveFileDialog1.FileName
                     Form2.Save2XML()
                     Form2.FirstRun = 0
+                    Form2.TextBox1.Modified = False
+                    MessageBox.Show(Form2.CurrentFilePath.ToString & " saved.", "File Save")
                 End If
-                Form2.TextBox1.Modified = False
-                MessageBox.Show(Form2.CurrentFilePath.ToString & " saved.", "File Save")
             Else
                 MessageBox.Show("Save File request cancelled by user.", "Cancelled")
             End If
