@@ -220,7 +220,7 @@ Public Class Form2
     End Function
     Private Sub Tick(ByVal state As Object)
         Dim tmrformat As String = "ddd, d/MM/yyyy   HH:mm:ss"
-        ClockTime.Text = Now.ToString(tmrformat)
+        BeginInvoke(New MethodInvoker(Sub() ClockTime.Text = Now.ToString(tmrformat)))
     End Sub
 
     Private Sub DeleteOldVersions()
@@ -254,7 +254,7 @@ Public Class Form2
                             Save2XML()
                         End If
                     Catch ex As Exception
-
+                        MessageBox.Show(ex.Message.ToString, "AutoSave Error")
                     End Try
                 Else
                     If MessageBox.Show("You have 'AutoSave' turned on and haven't yet saved your document, click OK to save your file or CANCEL to hide this message.", "AutoSave Document", MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
@@ -292,8 +292,9 @@ Public Class Form2
                     Exit Sub
 
                 Else
-                    'Ask user to save first
+                    'Ask user to save first, and keep the document if it was not saved
                     SaveToolStripMenuItem_Click(Me, New EventArgs)
+                    If rtbDoc.Modified = True Then Exit Sub
                     rtbDoc.Modified = False
                     rtbDoc.Clear()
                     PublicVars.currentFile = ""
@@ -321,8 +322,9 @@ Public Class Form2
 
                     OpenFile()
                 Else
-                    'Ask user to save first
+                    'Ask user to save first, and keep the document if it was not saved
                     SaveToolStripMenuItem_Click(Me, New EventArgs)
+                    If rtbDoc.Modified = True Then Exit Sub
                     OpenFile()
                 End If
             Else
@@ -348,12 +350,12 @@ Public Class Form2
 
                 If Path.GetExtension(OpenFileDialog1.FileName).ToUpper() = ".EXAMTEXT" Then
                     OpenXML(OpenFileDialog1.FileName)
-                End If
 
-                PublicVars.currentFile = OpenFileDialog1.FileName
-                PublicVars.CurrentFilePath = PublicVars.currentFile
-                rtbDoc.Modified = False
-                PublicVars.FirstRun = 0
+                    PublicVars.currentFile = OpenFileDialog1.FileName
+                    PublicVars.CurrentFilePath = PublicVars.currentFile
+                    rtbDoc.Modified = False
+                    PublicVars.FirstRun = 0
+                End If
 
             Else
                 MessageBox.Show("Open File request cancelled", "Cancelled")
@@ -375,7 +377,7 @@ Public Class Form2
             PublicVars.CandidateInfo_CandNum = objXN.SelectSingleNode("Candidate_Number").InnerText
             PublicVars.CandidateInfo_Exam = objXN.SelectSingleNode("Candidate_Exam").InnerText
             PublicVars.LineSpacing = CInt(objXN.SelectSingleNode("LineSpacing").InnerText)
-            rtbDoc.SelectedRtf = objXN.SelectSingleNode("Answer").InnerText
+            rtbDoc.Rtf = objXN.SelectSingleNode("Answer").InnerText
         Next
 
         PublicVars.HeaderToPrint = PublicVars.CandidateInfo_Name & " | Centre: " & My.Settings.ExamCentreNumber & " | Candidate: " & PublicVars.CandidateInfo_CandNum & " | " & PublicVars.CandidateInfo_Exam
@@ -415,8 +417,8 @@ Public Class Form2
                     If Path.GetExtension(PublicVars.currentFile).ToUpper() = ".EXAMTEXT" Then
                         Save2XML()
 
+                        rtbDoc.Modified = False
                     End If
-                    rtbDoc.Modified = False
                 Catch ex As Exception
                     MessageBox.Show(ex.Message.ToString, "File Save Error")
 
@@ -428,6 +430,8 @@ Public Class Form2
     End Sub
 
     Public Sub Save2XML()
+        Dim SelStart As Integer = rtbDoc.SelectionStart
+        Dim SelLength As Integer = rtbDoc.SelectionLength
         rtbDoc.SelectAll()
         If AutoSaveInProgress = 1 Then
             PublicVars.CurrentFilePath = BackupFilePath
@@ -474,7 +478,7 @@ Public Class Form2
 
         xmlExamText.Close()
 
-        SetCursorToEnd()
+        rtbDoc.Select(SelStart, SelLength)
     End Sub
 
     Public Shared Function ReplaceLastOccurrence(ByVal Source As String, ByVal Find As String, ByVal Replace As String) As String
@@ -505,10 +509,10 @@ Public Class Form2
 
                     PublicVars.currentFile = SaveFileDialog1.FileName
                     Save2XML()
-                End If
 
-                rtbDoc.Modified = False
-                MessageBox.Show(PublicVars.currentFile.ToString & " saved.", "File Saved")
+                    rtbDoc.Modified = False
+                    MessageBox.Show(PublicVars.currentFile.ToString & " saved.", "File Saved")
+                End If
 
             Else
 
@@ -832,6 +836,7 @@ Public Class Form2
     Private Sub CharacterMapToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CharacterMapToolStripMenuItem.Click
         Dim program As System.Diagnostics.Process
         program = System.Diagnostics.Process.Start("charmap.exe")
+        program.WaitForInputIdle()
         Dim pWnd As IntPtr = program.MainWindowHandle
 
         If IsIconic(pWnd) Then
@@ -850,7 +855,7 @@ Public Class Form2
     End Sub
 
     Private Sub ZoomToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoomToolStripMenuItem1.Click
-        CurrentZoom -= 0.1
+        CurrentZoom = Math.Max(CurrentZoom - 0.1, 0.1)
         Dim num As Single = Convert.ToSingle(CurrentZoom)
         rtbDoc.ZoomFactor = num
     End Sub
@@ -999,14 +1004,15 @@ Public Class Form2
         pageNum = 1
         TotalPages = 1
         PublicVars.checkPrint = 0
-        GetTotalNumberOfPages()
-        PublicVars.checkPrint = 0
         CurFont = rtbDoc.Font
         CurBackColour = rtbDoc.BackColor
         CurFontColour = rtbDoc.ForeColor
         rtbDoc.Font = New Font(My.Settings.PrintFontFamily, My.Settings.PrintFontSize)
         rtbDoc.BackColor = PublicVars.PrintBackColour
         rtbDoc.ForeColor = PublicVars.PrintFontColour
+        'Pages are counted in the print font
+        GetTotalNumberOfPages()
+        PublicVars.checkPrint = 0
     End Sub
 
     Private Sub PrintDocument1_EndPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
@@ -1065,6 +1071,7 @@ Public Class Form2
 ByVal e As System.Windows.Forms.FormClosingEventArgs) _
 Handles Me.FormClosing
 
+        TimerCtrl.Dispose()
         Try
             If rtbDoc.Modified = True Then
                 'Ask if the user wants to save
