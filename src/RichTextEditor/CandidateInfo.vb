@@ -80,8 +80,8 @@ Public Class CandidateInfo
                     Exit Sub
                 End If
 
-                ' Only a name ending in .ExamText, in any letter case, sets currentFile, saves and
-                ' says so.
+                ' Only a name ending in .ExamText, in any letter case, becomes Form2's current file,
+                ' is saved and is reported.
                 If Path.GetExtension(saveFileDialog1.FileName).ToUpper = ".EXAMTEXT" Then
 
 
