@@ -536,7 +536,7 @@ Public Class Form2
         ' becomes 8, and a size of 4 or less makes the Font constructor throw.
         Using HeaderFont As New Font(My.Settings.ExamFontFamily, (My.Settings.PrintFontSize - 4))
             e.Graphics.DrawString(HeaderToPrint, HeaderFont, Brushes.Black, _
-            95, 79 - 29)
+            95, 50)
             e.Graphics.DrawString("Page: " & PageNum, HeaderFont, Brushes.Black, _
                 e.PageBounds.Width - 100, e.PageBounds.Height - 87)
         End Using
@@ -597,8 +597,7 @@ Public Class Form2
         iPtr = proc.MainWindowHandle
 
         If IsIconic(iPtr) Then
-            ' 9 is the value of SW_RESTORE.
-            ShowWindow(iPtr, 9)
+            ShowWindow(iPtr, SW_RESTORE)
         End If
         ' TopMost is turned off so the character map can appear above this form.
         Me.TopMost = False
