@@ -45,7 +45,7 @@ Public Class Form2
     Public Print_Background As String
     Public Shrink_To_Fit As String
     Public SavePromptAfterCandidateInfoScreenOnLaunch As Integer = My.Settings.SavePromptAfterCandidateInfoScreenOnLaunch
-    Public AutoSaveFileExists As Integer = My.Settings.AutoSave
+    Public AutoSave As Integer = My.Settings.AutoSave
     Public PrintDocumentNow As Boolean = False
     Public DisableKeys As Integer = My.Settings.DisableWinKeys
 
@@ -125,8 +125,8 @@ Public Class Form2
 
     'Displays the current time in a specific format, on the form's own thread
     Private Sub Tick(ByVal state As Object)
-        Dim Nowtime As String = "ddd, d/MM/yyyy   HH:mm:ss"
-        BeginInvoke(New MethodInvoker(Sub() ClockTime.Text = (Now.ToString(Nowtime))))
+        Dim TimeFormat As String = "ddd, d/MM/yyyy   HH:mm:ss"
+        BeginInvoke(New MethodInvoker(Sub() ClockTime.Text = Now.ToString(TimeFormat)))
     End Sub
     Private TimerCtrl As System.Threading.Timer
 
@@ -384,7 +384,7 @@ Public Class Form2
             ' With AutoSave set to 1, the chosen exam file is also rewritten. The default
             ' CurrentFilePath is a folder, so File.Exists is False until a real file has been
             ' picked.
-            If AutoSaveFileExists = 1 Then
+            If AutoSave = 1 Then
                 If File.Exists(CurrentFilePath) = True Then
                     Try
                         Save2XML()
