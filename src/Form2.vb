@@ -211,7 +211,7 @@ Public Class Form2
                 FirstRun = 0
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
             Exit Sub
         End Try
         If ShowMsgWindow = True Then
@@ -312,7 +312,7 @@ Public Class Form2
             OpenXML()
         Catch ex As Exception
             CurrentFilePath = Nothing
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -389,7 +389,7 @@ Public Class Form2
                     Try
                         Save2XML()
                     Catch ex As Exception
-                        MessageBox.Show(ex.Message.ToString, "Error")
+                        MessageBox.Show(ex.Message, "Error")
                     End Try
                 End If
             End If
@@ -565,11 +565,7 @@ Public Class Form2
     ''' until the next key.
     ''' </summary>
     Private Sub TextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyUp
-        Dim x As String
-        Dim y As Integer
-        x = TextBox1.Text
-        y = CountWords(x)
-        ToolStripStatusLabel_WordCountValue.Text = y
+        ToolStripStatusLabel_WordCountValue.Text = CountWords(TextBox1.Text)
         ToolStripStatusLabel_CharCountValue.Text = TextBox1.TextLength
     End Sub
 

@@ -89,26 +89,21 @@ Public Class CandidateInfo
                     Form2.Save2XML()
                     Form2.FirstRun = 0
                     Form2.TextBox1.Modified = False
-                    MessageBox.Show(Form2.CurrentFilePath.ToString & " saved.", "File Save")
+                    MessageBox.Show(Form2.CurrentFilePath & " saved.", "File Save")
                 End If
             Else
                 MessageBox.Show("Save File request cancelled by user.", "Cancelled")
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
     Function VerifyInfoBoxes() As Boolean
         'On The OK/Print click, this function is called. It checks each textbox has over one character. If it reads less or equal to 1
         'This error is then flagged to the user, and a false result is returned
-        Dim nam As Integer = tb_Name.TextLength
-        Dim cnd As Integer = tb_CandNum.TextLength
-        Dim exb As Integer = tb_Exam.TextLength
-        Dim ctn As Integer = tb_CentreNum.TextLength
-
         ' A length of 0 or 1 is rejected: "A" fails and "AB" passes. This is the same threshold
         ' the KeyUp handlers use to hide the labels again.
-        If nam <= 1 Or cnd <= 1 Or exb <= 1 Or ctn <= 1 Then
+        If tb_Name.TextLength <= 1 Or tb_CandNum.TextLength <= 1 Or tb_Exam.TextLength <= 1 Or tb_CentreNum.TextLength <= 1 Then
             ' Each box is checked on its own so every failing field is flagged at once. Labels are
             ' only shown here, never hidden.
             If tb_Name.TextLength <= 1 Then
