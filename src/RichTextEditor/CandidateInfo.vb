@@ -126,7 +126,7 @@ Public Class CandidateInfo
     End Function
 
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btn_print.Click
+    Private Sub btn_print_Click(sender As Object, e As EventArgs) Handles btn_print.Click
         If VerifyInfoBoxes() Then 'if this function returns true, everything is fine and it proceeds, otherwise it errors and returns the reason. 
             'These results flag errors on the screen
             'If everything is ok, the textbox values are placed in public variables and the screen closes
@@ -139,7 +139,7 @@ Public Class CandidateInfo
 
     End Sub
 
-    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_Name.KeyPress
+    Private Sub tb_Name_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_Name.KeyPress
         ' Code 8 is backspace, so it is always let through; every other key is tested against the
         ' allowed range.
         If Asc(e.KeyChar) <> 8 Then
@@ -152,7 +152,7 @@ Public Class CandidateInfo
         End If
     End Sub
 
-    Private Sub TextBox3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_CandNum.KeyPress
+    Private Sub tb_CandNum_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_CandNum.KeyPress
         If Asc(e.KeyChar) <> 8 Then
             ' Only the digits 0 to 9 (codes 48 to 57) pass, apart from backspace.
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
@@ -161,7 +161,7 @@ Public Class CandidateInfo
         End If
     End Sub
 
-    Private Sub TextBox5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_CentreNum.KeyPress
+    Private Sub tb_CentreNum_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_CentreNum.KeyPress
         If Asc(e.KeyChar) <> 8 Then
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
                 e.Handled = True
