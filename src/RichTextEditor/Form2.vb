@@ -865,7 +865,7 @@ Public Class Form2
         rtbDoc.ZoomFactor = 1
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrPrint.Click
+    Private Sub tbrPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrPrint.Click
         PrintToolStripMenuItem_Click(Me, e)
     End Sub
 
