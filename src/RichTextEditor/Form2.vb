@@ -295,7 +295,6 @@ Public Class Form2
                     'Ask user to save first, and keep the document if it was not saved
                     SaveToolStripMenuItem_Click(Me, New EventArgs)
                     If rtbDoc.Modified = True Then Exit Sub
-                    rtbDoc.Modified = False
                     rtbDoc.Clear()
                     PublicVars.currentFile = ""
                     Exit Sub
